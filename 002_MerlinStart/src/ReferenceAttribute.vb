@@ -1,0 +1,6 @@
+Option Explicit On 
+Option Strict On
+
+Friend NotInheritable Class ReferenceAttribute
+    Inherits Attribute
+End Class
