@@ -15,6 +15,24 @@ namespace AgentObjects {
     public class AgentClass : IAgentCtlEx, Agent, _AgentEvents_Event {
 
         /// <summary>
+        ///Characters property
+        ///</summary>
+        public virtual extern IAgentCtlCharacters Characters { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+
+        /// <summary>
+        ///PropertySheet property
+        ///</summary>
+        public virtual extern IAgentCtlPropertySheet PropertySheet { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+
+        public virtual extern event _AgentEvents_ActivateInputEventHandler ActivateInput;
+
+        public virtual extern event _AgentEvents_ClickEventHandler Click;
+
+        public virtual extern event _AgentEvents_DblClickEventHandler DblClick;
+
+        public virtual extern event _AgentEvents_CommandEventHandler Command;
+
+        /// <summary>
         ///ShowDefaultCharacterProperties method
         ///</summary>
         /// <param name="x">Type: VARIANT</param>
