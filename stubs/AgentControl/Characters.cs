@@ -166,8 +166,8 @@ namespace AgentControl
     }
 
     /// <summary>
-    /// The character's window: without border, shown without taking activation, so that keys
-    /// sent to the focused window still reach the window that had the focus.
+    /// The character's window: without border, and without taking the focus, so that keys sent
+    /// to the focused window still reach the window that had the focus.
     /// </summary>
     public class CharacterWindow : Form
     {
@@ -188,7 +188,19 @@ namespace AgentControl
         public string Animation { get; private set; }
         public string Words { get; private set; }
 
-        protected override bool ShowWithoutActivation => true;
+        /// <summary>
+        /// A popup window: the window manager leaves it unmanaged, so a click on it does not
+        /// take the focus from the window that had it.
+        /// </summary>
+        protected override CreateParams CreateParams
+        {
+            get
+            {
+                CreateParams cp = base.CreateParams;
+                cp.Style |= unchecked((int)0x80000000);
+                return cp;
+            }
+        }
 
         public void Show(string animation, string words)
         {
