@@ -273,7 +273,8 @@ Public Class JobTests
                 Assert.Equal(items.Select(Function(item) item Is clicked), program.Run(Function() items.Select(Function(item) item.Checked).ToArray()))
             Next
         End Using
-        Dim start As New ProcessStartInfo("faketime", "-f ""@2030-01-01 10:59:50"" mono MerlinStart.exe") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim start As New ProcessStartInfo("faketime", "-f ""@2030-01-01 10:59:50"" mono MerlinStart.exe") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .WorkingDirectory = Path.GetDirectoryName(GetType(MerlinStart.Form1).Assembly.Location)}
         Using merlin = Process.Start(start)
             Dim heard As New List(Of String)
             AddHandler merlin.OutputDataReceived, Sub(sender, e)
