@@ -204,16 +204,17 @@ Public Class JobTests
         Using program As New RunningProgram()
             Assert.Equal("Merlin says: In the window just opened, click on the speech input tab and set your listen key." & vbLf,
                          program.Run(Sub() CType(program.Control("Button1"), Button).PerformClick()))
-            Assert.True(program.Run(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Agent Property Sheet" AndAlso f.Visible)))
+            Dim sheet = program.Form("Agent Property Sheet")
+            Assert.True(program.Run(Function() sheet.Visible))
         End Using
     End Sub
 
-    ''' <summary>The page opens through Process.Start, which Mono cannot do; Merlin speaks after.</summary>
+    ''' <summary>The page opens through Process.Start, which Mono cannot do; Merlin speaks after it.</summary>
     <Fact>
     Public Sub WebLinkOpensTheSite()
         Using program As New RunningProgram()
             Dim failure = Assert.ThrowsAny(Of Exception)(Sub() program.Raise(program.Control("lblCalbeLix"), "OnClick", EventArgs.Empty))
-            Assert.Contains("at MerlinStart.Form1.lblCalbeLix_Click", failure.ToString())
+            Assert.Matches("Process\.Start \(System\.String fileName\)[^\n]*\n\s*at MerlinStart\.Form1\.lblCalbeLix_Click", failure.ToString())
         End Using
     End Sub
 
@@ -324,6 +325,7 @@ Public Class JobTests
             Assert.NotNull(box)
             Assert.EndsWith("Merlin plays announce" & vbLf & "Merlin says: the time is " & Format(at, "h:mm tt") & vbLf & "Merlin says: Call home" & vbLf, program.Printed)
             program.Run(Sub() box.Close())
+            program.Settle()
             Assert.Equal({"", "", ""}, program.Run(Function() {"TextBox1", "TextBox2", "TextBox4"}.Select(Function(name) reminder.Controls(name).Text).ToArray()))
             Thread.Sleep(2500)
             Assert.Single(Text.RegularExpressions.Regex.Matches(program.Printed, "plays announce"))
