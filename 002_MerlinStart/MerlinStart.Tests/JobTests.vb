@@ -16,6 +16,7 @@ Public Class JobTests
                             "Merlin says: and welcome to the Merlin Start, version 3.0, program" & vbLf &
                             "Merlin plays restpose" & vbLf &
                             "Merlin says: Enjoy!", program.Printed)
+            program.Settle()
             Dim screen = Windows.Forms.Screen.PrimaryScreen.Bounds
             Assert.Equal(New Point(CInt(screen.Width * 0.7), CInt(screen.Height * 0.1)), New Point(program.Merlin.Left, program.Merlin.Top))
             Assert.Equal(New Point(program.Merlin.Left - program.Form1.Width, program.Merlin.Top), program.Form1.Location)
@@ -116,6 +117,7 @@ Public Class JobTests
             Assert.False(program.Run(Function() program.Form1.Visible))
             program.Run(Sub() program.Merlin.MoveTo(700, 300, Nothing))
             Assert.Equal("Merlin says: speech" & vbLf, program.Command("speech"))
+            program.Settle()
             Assert.True(program.Run(Function() program.Form1.Visible))
             Assert.Equal(New Point(700 - program.Form1.Width, 300), program.Form1.Location)
         End Using
@@ -148,6 +150,7 @@ Public Class JobTests
             Assert.Null(program.Form("Form3"))
             program.Run(Sub() program.Merlin.RaiseClick(1))
             Dim notes = program.Form("Form3")
+            program.Settle()
             Assert.True(program.Run(Function() notes.Visible))
             Dim merlin = program.Merlin
             Assert.Equal(New Point(CInt(merlin.Left - notes.Width + 0.3 * merlin.Width), CInt(merlin.Top + 0.3 * merlin.Height)), notes.Location)
@@ -303,6 +306,7 @@ Public Class JobTests
             program.Run(Sub() menu.PerformClick())
             Dim reminder = program.Form("Form2")
             Dim form1 = program.Form1
+            program.Settle()
             Assert.Equal(New Point(CInt(form1.Left + 0.6 * form1.Width), CInt(form1.Top + 0.5 * form1.Height)), reminder.Location)
             program.Run(Sub() menu.PerformClick())
             Assert.False(program.Run(Function() reminder.Visible))
