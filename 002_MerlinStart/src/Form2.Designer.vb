@@ -94,6 +94,7 @@ Partial Class Form2
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(239, 125)
+        Me.ControlBox = False
         Me.Controls.Add(Me.btnSet)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label2)
@@ -102,8 +103,6 @@ Partial Class Form2
         Me.Controls.Add(Me.TextBox2)
         Me.Controls.Add(Me.TextBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
         Me.Name = "Form2"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
