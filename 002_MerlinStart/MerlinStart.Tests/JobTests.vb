@@ -209,6 +209,11 @@ Public Class JobTests
                          program.Run(Sub() CType(program.Control("Button1"), Button).PerformClick()))
             Dim sheet = program.Form("Agent Property Sheet")
             Assert.True(program.Run(Function() sheet.Visible))
+            program.Run(Sub() sheet.Close())
+            Assert.False(program.Run(Function() sheet.Visible))
+            Assert.Equal("Merlin says: In the window just opened, click on the speech input tab and set your listen key." & vbLf,
+                         program.Run(Sub() CType(program.Control("Button1"), Button).PerformClick()))
+            Assert.True(program.Run(Function() sheet.Visible))
         End Using
     End Sub
 

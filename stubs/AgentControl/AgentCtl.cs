@@ -89,6 +89,18 @@ namespace AgentControl
     {
         private readonly Form window = new Form { Text = "Agent Property Sheet" };
 
+        /// <summary>A person closing the sheet hides it, so that it can be shown again.</summary>
+        public PropertySheet()
+        {
+            window.FormClosing += (sender, e) =>
+            {
+                if (e.CloseReason != CloseReason.UserClosing)
+                    return;
+                e.Cancel = true;
+                window.Hide();
+            };
+        }
+
         public bool Visible { get => window.Visible; set => window.Visible = value; }
 
         public short Left => throw new NotSupportedException();
