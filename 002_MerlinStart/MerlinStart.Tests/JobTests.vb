@@ -173,6 +173,10 @@ Public Class JobTests
             program.Run(Sub() box.Text = "changed")
             Assert.Equal("Merlin says: Complete" & vbLf, program.Run(Sub() CType(notes.Controls("btnRead"), Button).PerformClick()))
             Assert.Equal("secret note", program.Run(Function() box.Text))
+            program.Run(Sub() program.Form1.DocumentsPath = Path.Combine(program.Form1.DocumentsPath, "missing"))
+            Assert.Equal("Merlin says: Text data could not be written to your, my documents folder." & vbLf,
+                         program.Run(Sub() CType(notes.Controls("btnSave"), Button).PerformClick()))
+            Assert.Equal("secret note", program.Run(Function() box.Text))
         End Using
     End Sub
 

@@ -17,12 +17,13 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Win+M minimizes all windows. The Windows key is pressed, then M, then the Windows key is
-    ''' released.
+    ''' Win+M minimizes all windows. The Windows key is pressed, then M is pressed and released,
+    ''' then the Windows key is released.
     ''' </summary>
     Public Sub Desktop()
         keybd_event(VK_LWIN, 0, 0, 0)
         keybd_event(Asc("M"), 0, 0, 0)
+        keybd_event(Asc("M"), 0, KEYEVENTF_KEYUP, 0)
         keybd_event(VK_LWIN, 0, KEYEVENTF_KEYUP, 0)
     End Sub
 
@@ -165,7 +166,7 @@ Public Class Form1
                 rc = ShellExecute(0, "", "firefox.exe", "", "", vbNormalFocus)
                 ' ShellExecute returns 32 or less on failure, for example when firefox.exe cannot
                 ' be found.
-                If rc > 40 Then
+                If rc > 32 Then
                     speak("mozilla")
                 Else
                     speak("mozilla firefox is not installed.")

@@ -28,8 +28,11 @@ Public Class Form3
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        WriteFile()
-        Form1.speak("Text data is being encrypted and written to your, my documents folder, complete.")
+        If WriteFile() Then
+            Form1.speak("Text data is being encrypted and written to your, my documents folder, complete.")
+        Else
+            Form1.speak("Text data could not be written to your, my documents folder.")
+        End If
     End Sub
 
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
@@ -59,7 +62,7 @@ Public Class Form3
         TextBox3.Text = crypt(TextBox3.Text, True)
     End Sub
 
-    Public Sub WriteFile()
+    Public Function WriteFile() As Boolean
         On Error Resume Next
         encryptAll()
 
@@ -67,7 +70,8 @@ Public Class Form3
         My.Computer.FileSystem.WriteAllText(Form1.DocumentsPath & "\" & "MyNotes2.txt", TextBox2.Text, False)
         My.Computer.FileSystem.WriteAllText(Form1.DocumentsPath & "\" & "MyNotes3.txt", TextBox3.Text, False)
         decipherAll()
-    End Sub
+        Return Err.Number = 0
+    End Function
 
     Public Function crypt(ByVal strOriginal, ByVal encrypting) As String
         Dim strModified As String = "", X As Integer, intChar As String
