@@ -71,7 +71,7 @@ namespace AgentObjects
             // FindConnectionPoint reports failure as an exception, so this line is reached only
             // after a successful lookup. The list is created after it, so a failed lookup leaves
             // both fields unchanged.
-            m_ConnectionPoint = (IConnectionPoint)tmpConnectionPoint;
+            m_ConnectionPoint = tmpConnectionPoint;
 
             //create the event collection 
             m_aEventSinkHelpers = new ArrayList();
