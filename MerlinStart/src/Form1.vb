@@ -2,7 +2,7 @@ Imports System.IO
 Public Class Form1
     Public rc As String
     Public DocumentsPath, PicturesPath, MusicPath, UserName As String
-    Public sw1, swSpeak, swAnnounceTime, swAnnounceReminder, mmlastmm As String
+    Public swDesktopHint, swSpeak, swAnnounceTime, swAnnounceReminder, mmlastmm As String
     Public hh1, mm1 As Integer
     Dim c As AgentObjects.IAgentCtlCharacter
     Dim mm, lastmm As Integer
@@ -106,10 +106,10 @@ Public Class Form1
     ''' and Follow runs before Show so the form appears beside the character.
     ''' </summary>
     Public Sub Speech()
-        If sw1 <> "1" Then
+        If swDesktopHint <> "1" Then
             speak("To show your desktop, double click me at any time")
         End If
-        sw1 = "1"
+        swDesktopHint = "1"
 
         If Me.Visible Then
             Me.Hide()
@@ -223,9 +223,9 @@ Public Class Form1
     ''' Speech is skipped only when swSpeak is exactly "off". Any other value, including Nothing,
     ''' still speaks.
     ''' </summary>
-    Public Sub speak(ByVal xxx As String)
+    Public Sub speak(ByVal words As String)
         If swSpeak = "off" Then Exit Sub
-        c.Speak(xxx)
+        c.Speak(words)
     End Sub
     ''' <summary>
     ''' c.Stop drops Merlin's queued speech and animations before the forms close.
@@ -282,7 +282,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Label4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblHide.Click
+    Private Sub lblHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblHide.Click
         Me.Hide()
     End Sub
 
