@@ -410,7 +410,7 @@ Public Class Form1
     ''' first hit.
     ''' </summary>
     Public Sub checkReminder()
-        If swAnnounceReminder = "y" And hh1 = Val(Hour(Now)) And mm1 = Val(Minute(Now)) Then
+        If swAnnounceReminder = "y" And hh1 = Hour(Now) And mm1 = Minute(Now) Then
             c.Play("announce")
             sayTime()
             speak(Form2.TextBox4.Text)
